@@ -408,7 +408,7 @@ Err_Renamed:
             Exit Sub
         Else
 
-            MsgBox(LB_dt.SelectedItem & "を削除しますか？")
+            Call z_M_msgb.Exact_msgc("", LB_dt.SelectedItem & "を削除しますか？", 2, False, False, z_M_msgb.Exact_mbs, 0, "", "", "", z_M_msgb.clpbn, z_M_msgb.clk)
             If z_M_msgb.clpbn = 1 Then
                 ' td_no is indexed by list position, which matches the order data_get added the
                 ' items.

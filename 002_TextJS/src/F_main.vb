@@ -380,5 +380,12 @@ err_head:
         Me.Close()
     End Sub
 
+    Protected Overrides Sub WndProc(ByRef m As System.Windows.Forms.Message)
+        ' Under Mono, mouse messages queued for this form still arrive after B_set has closed and
+        ' disposed it; handling them would raise ObjectDisposedException and end the program.
+        If IsDisposed Then Exit Sub
+        MyBase.WndProc(m)
+    End Sub
+
 
 End Class

@@ -27,10 +27,23 @@ Module M_main
 
 
     Public Sub main()
-        Using f As New F_msg
+        Using f As F_set = F_set
             Application.Run(f)
         End Using
     End Sub
+    ''' <summary>
+    ''' The text cut to n places as a fixed-width font shows it, a full-width character taking two.
+    ''' </summary>
+    Public Function fStrCut(ByVal text As String, ByVal n As Integer) As String
+        Dim sjis As System.Text.Encoding = System.Text.Encoding.GetEncoding("shift_jis")
+        Dim i As Integer
+        Dim width As Integer = 0
+        For i = 0 To Len(text) - 1
+            width = width + sjis.GetByteCount(text.Substring(i, 1))
+            If width > n Then Return text.Substring(0, i)
+        Next
+        Return text
+    End Function
     ''' <summary>
     ''' The old _cb.txt is deleted first, so when the clipboard has no text cb_1read finds no file
     ''' and sets cb_ex_f to False instead of reading stale lines.
@@ -52,7 +65,7 @@ L0:
         Else
             Exit Sub
         End If
-        ' Written in Shift_JIS; cb_1read reads it back with the system default ANSI encoding.
+        ' Written in Shift_JIS, the encoding cb_1read reads it back in.
         Dim fouts As New System.IO.StreamWriter(System.Windows.Forms.Application.StartupPath & "\" & My.Application.Info.AssemblyName & "_cb.txt", False, System.Text.Encoding.GetEncoding("shift_jis"))
         fouts.Write(out_w)
         fouts.Close()
@@ -67,7 +80,7 @@ L0:
         cb_max = 0
 
         If System.IO.File.Exists(System.Windows.Forms.Application.StartupPath & "\" & My.Application.Info.AssemblyName & "_cb.txt") Then
-            Dim r As System.IO.StreamReader = New System.IO.StreamReader(System.Windows.Forms.Application.StartupPath & "\" & My.Application.Info.AssemblyName & "_cb.txt", System.Text.Encoding.Default)
+            Dim r As System.IO.StreamReader = New System.IO.StreamReader(System.Windows.Forms.Application.StartupPath & "\" & My.Application.Info.AssemblyName & "_cb.txt", System.Text.Encoding.GetEncoding("shift_jis"))
             Dim line As String = String.Empty
 
 
@@ -168,7 +181,7 @@ L0:
                 out_w = out_w & System.Environment.NewLine & Chr(&H22) & data_line_0 & Chr(&H22) & Chr(&H2C) & Chr(&H22) & data_line_1 & Chr(&H22)
             End If
             If F_set.RB_odr.Checked Then
-                out_w = out_w & Chr(&H22) & data_line_0 & F_set.TB_odr.Text & data_line_1
+                out_w = out_w & System.Environment.NewLine & data_line_0 & F_set.TB_odr.Text & data_line_1
             End If
 
             If out_head <> "" Then

@@ -14,6 +14,8 @@ Module M_msgb
     Public w1_size As Integer
     Public h1_size As Integer
     Public cl_stop As Boolean
+    Public clpbn As Integer
+    Public clk As Integer
     ''' <summary>
     ''' Parameters come from the module fields, and para_clear resets them after every call,
     ''' including the error path, so each call must set them again.
@@ -51,6 +53,22 @@ L0:
         para_clear()
         Eb_num_r = 0
 
+    End Sub
+    ''' <summary>
+    ''' Sets the message fields from its arguments, shows the box through Exact_msgbox and hands
+    ''' the pressed button back in clpbn, as Exact_msg (1 yes, 2 no, 3 cancel). The two Booleans,
+    ''' the Integer and clk are taken as the callers pass them and are not used.
+    ''' </summary>
+    Public Sub Exact_msgc(ByVal title As String, ByVal msg As String, ByVal b_num As Integer, ByVal flag1 As Boolean, ByVal flag2 As Boolean, ByVal mbs As Boolean, ByVal number As Integer, ByVal name1 As String, ByVal name2 As String, ByVal name3 As String, ByRef clpbn As Integer, ByRef clk As Integer)
+        Etitle_n = title
+        Emsg_t = msg
+        Eb_num = b_num
+        Exact_mbs = mbs
+        Eb_n1 = name1
+        Eb_n2 = name2
+        Eb_n3 = name3
+        Exact_msgbox()
+        clpbn = Exact_msg
     End Sub
     Public Sub nomal_msgbox()
         On Error GoTo L0

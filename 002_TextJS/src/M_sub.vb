@@ -41,5 +41,30 @@ Module M_sub
 L0:
         On Error Resume Next
     End Function
+    ''' <summary>
+    ''' Brings the running program with this process name (for example "EXCEL") to the front;
+    ''' nothing happens when none runs.
+    ''' </summary>
+    Public Sub app_active(ByVal name As String)
+        On Error Resume Next
+        Dim procs() As System.Diagnostics.Process = System.Diagnostics.Process.GetProcessesByName(name)
+        If procs.Length > 0 Then AppActivate(procs(0).Id)
+    End Sub
+    ''' <summary>
+    ''' Sends Escape to the active program, so a spreadsheet leaves cell editing. Only on Windows:
+    ''' Mono's SendKeys reaches no other program and can crash in X11's key lookup.
+    ''' </summary>
+    Public Sub put_esc()
+        On Error Resume Next
+        If Environment.OSVersion.Platform = PlatformID.Win32NT Then SendKeys.SendWait("{ESC}")
+    End Sub
+    ''' <summary>
+    ''' Sends Ctrl+V to the active program, which pastes the clipboard there; only on Windows, as
+    ''' put_esc.
+    ''' </summary>
+    Public Sub put_cv()
+        On Error Resume Next
+        If Environment.OSVersion.Platform = PlatformID.Win32NT Then SendKeys.SendWait("^v")
+    End Sub
 
 End Module

@@ -75,6 +75,21 @@ Module ini_file
 
     End Function
 
+    ''' <summary>
+    ''' Writes a record under a numeric key in the Data section of the file puti uses.
+    ''' </summary>
+    Public Sub putt(ByVal key As Integer, ByVal data As String)
+        On Error Resume Next
+        PutIni("Data", key, data, System.Windows.Forms.Application.StartupPath & "\" & My.Application.Info.AssemblyName & ".ini")
+    End Sub
+    ''' <summary>
+    ''' Reads the record under a numeric key; "" when the key or the file is missing.
+    ''' </summary>
+    Public Function gett(ByVal key As Integer) As String
+        On Error Resume Next
+        gett = GetIni("Data", key, "", System.Windows.Forms.Application.StartupPath & "\" & My.Application.Info.AssemblyName & ".ini")
+    End Function
+
     Public Sub puti_e(ByVal item As String, ByVal data As String)
         On Error Resume Next
         PutIni("Edit", item, data, sys_path & "\" & My.Application.Info.AssemblyName & ".ini")

@@ -86,6 +86,13 @@ Public Class PagenoTests
         Dim shown As List(Of String) = Run("1", "OK", "Yes", "前|OK", "Yes", "次|OK", "OK")
         Assert.Contains("この名前は既に使用されています。", shown(3))
         Assert.Equal("次,1", ini_file.gett(10001))
+
+        Run("2", "OK", "Yes", "上,下|OK", "OK")
+        Assert.Equal("【上,下】【2】", Items().Last())
+        Assert.Contains("この名前は既に使用されています。", Run("3", "OK", "Yes", "上,下|OK", "No")(3))
+        form.LB_dt.SelectedIndex = 2
+        Answer(AddressOf form.B_cbout.PerformClick, "OK")
+        Assert.Equal("2", Clipboard.GetText())
     End Sub
 
     <Fact>

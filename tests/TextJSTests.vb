@@ -33,7 +33,8 @@ Public Class TextJSTests
 
     <Fact>
     Public Sub ChangedOptionsAreWrittenAndShownAtTheNextStart()
-        fset.RB_csv.PerformClick()
+        fset.RB_inyoufu.PerformClick()
+        Assert.Contains("無処理を強制選択します。", Assert.Single(Answer(AddressOf fset.RB_csv.PerformClick, "OK")))
         fset.RB_spm2.PerformClick()
         fset.TB_spmn.Text = "3"
         fset.B_spmn.PerformClick()
@@ -54,6 +55,10 @@ Public Class TextJSTests
         Assert.Contains("分割処理終了しました。", Assert.Single(shown))
         Assert.Equal(NL & "ABC" & vbTab & "DEF" & NL & "GHI" & vbTab & "JKL", Clipboard.GetText())
         Assert.Equal("終了", fset.B_close.Text)
+
+        Assert.Equal(NL & "ABC" & vbTab & "D" & NL & vbTab & NL & "EF" & vbTab, Run("ABCD" & NL & NL & "EF", fset.Button2))
+        Dim many As IEnumerable(Of String) = Enumerable.Range(1000, 1500).Select(Function(n) CStr(n))
+        Assert.Equal(NL & String.Join(NL, many.Select(Function(x) x.Insert(3, vbTab))), Run(String.Join(NL, many), fset.Button2))
     End Sub
 
     <Fact>

@@ -49,7 +49,8 @@ Public Class F_pagenovb
 
                         If data_chk(name_d) Then
                             ' Stored records separate name and data with a comma, so commas in the
-                            ' result are kept as "_". B_cbout_Click turns them back.
+                            ' result are kept as "_". B_cbout_Click turns them back. Records are split
+                            ' at their last comma, so the name may hold commas.
                             data_d = Replace(print_ex, ",", "_")
 
                             ' data_chk has just set end_dno to the first key with no value, so the
@@ -325,7 +326,7 @@ Err_Renamed:
             If it = "" Then
                 Exit Do
             Else
-                Dim Sp As String() = it.Split(","c)
+                Dim Sp As String() = System.Text.RegularExpressions.Regex.Split(it, ",(?=[^,]*$)")
                 ' A deleted record keeps its key with the delete marker instead of becoming empty.
                 ' An empty value ends this scan and would hide every record after it.
                 If Sp(0) = delete_cd Then
@@ -373,7 +374,7 @@ Err_Renamed:
             If it = "" Then
                 Exit Do
             Else
-                Dim Sp As String() = it.Split(","c)
+                Dim Sp As String() = System.Text.RegularExpressions.Regex.Split(it, ",(?=[^,]*$)")
                 ' Only the name field is compared, so the same data may be saved under different
                 ' names.
                 If Sp(0) = cmp_d Then
@@ -445,7 +446,7 @@ Err_Renamed:
 
             ' p(1) exists only if the record has a comma. The delete marker has none, but data_get
             ' never lists marked records.
-            Dim p As String() = svd_l.Split(","c)
+            Dim p As String() = System.Text.RegularExpressions.Regex.Split(svd_l, ",(?=[^,]*$)")
             svd_l = Replace(p(1), "_", ",")
             Clipboard.SetDataObject(svd_l, True)
             Call z_M_msgb.Exact_msgc("", "クリップボードに入れました。", 1, False, False, z_M_msgb.Exact_mbs, 0, "", "", "", z_M_msgb.clpbn, z_M_msgb.clk)

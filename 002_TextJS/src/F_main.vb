@@ -204,6 +204,7 @@ err_head:
 
         Exit Sub
 err_head:
+        If Err.Number <> 0 Then MsgBox("分割処理でエラーが発生しました。" & vbCrLf & Err.Description)
         On Error Resume Next
     End Sub
 
@@ -334,6 +335,7 @@ err_head:
 
     Private Sub T_end_Tick(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles T_end.Tick
         On Error Resume Next
+        T_end.Enabled = False
         Call form_ini()
 
 

@@ -65,13 +65,12 @@ E99:
         '***********************************
         On Error Resume Next
         If RB_csv.Checked = True Then
+            ini_file.puti("out_odr_m", 2)
             ' csv and 指定文字 output allow no quoting or apostrophe. If one is set, RB_non is forced
-            ' and this handler does not write out_odr_m; RB_non's handler saves add as "0".
+            ' and its handler saves add as "0".
             If RB_inyoufu.Checked = True Or RB_apo.Checked = True Then
                 MsgBox("区分後データ処理は、無処理を強制選択します。")
                 RB_non.Checked = True
-            Else
-                ini_file.puti("out_odr_m", 2)
             End If
         End If
     End Sub

@@ -76,17 +76,20 @@ L0:
     Public Sub cb_1read()
         On Error GoTo L0
         Dim i As Integer
+        Dim r As System.IO.StreamReader = Nothing
         System.Array.Clear(cb_data, 0, UBound(cb_data))
         cb_max = 0
 
         If System.IO.File.Exists(System.Windows.Forms.Application.StartupPath & "\" & My.Application.Info.AssemblyName & "_cb.txt") Then
-            Dim r As System.IO.StreamReader = New System.IO.StreamReader(System.Windows.Forms.Application.StartupPath & "\" & My.Application.Info.AssemblyName & "_cb.txt", System.Text.Encoding.GetEncoding("shift_jis"))
+            r = New System.IO.StreamReader(System.Windows.Forms.Application.StartupPath & "\" & My.Application.Info.AssemblyName & "_cb.txt", System.Text.Encoding.GetEncoding("shift_jis"))
             Dim line As String = String.Empty
 
 
             While r.Peek() >= 0
 
                 Dim strAll As String = r.ReadLine()
+                ' Grown before it fills, so the entry after the last line always exists.
+                If i >= UBound(cb_data) Then ReDim Preserve cb_data(2 * i)
                 cb_data(i) = strAll
                 i = i + 1
 
@@ -103,6 +106,7 @@ L0:
         Exit Sub
 L0:
         On Error Resume Next
+        If r IsNot Nothing Then r.Close()
     End Sub
     ''' <summary>
     ''' sep_m 1 splits each line after the number of characters in TB_spmn; sep_m 2 splits at the
@@ -136,7 +140,7 @@ L0:
                         ' With TB_spmn "3" and the line "ABCDEF", the left is "ABC" and the right
                         ' "DEF".
                         data_line_0 = Left(data_line, CInt(F_set.TB_spmn.Text))    '左側分割文字列
-                        data_line_1 = Mid(data_line, CInt(F_set.TB_spmn.Text + 1), Len(data_line) - 1) '右側分割文字列
+                        data_line_1 = Mid(data_line, CInt(F_set.TB_spmn.Text + 1), Len(data_line)) '右側分割文字列
                     End If
                 Case 2
                     ' The IndexOf result is kept as text, so "-1" means the separator was not
@@ -154,7 +158,7 @@ L0:
                             data_line_1 = Mid(data_line, CInt(idx + 1), Len(data_line)) '右側分割文字列
                         Else
                             data_line_0 = Left(data_line, CInt(idx + 1 + (bara_win - 1)))                    '左側分割文字列
-                            data_line_1 = Mid(data_line, CInt(idx + 2 + (bara_win - 1)), Len(data_line) - 2) '右側分割文字列
+                            data_line_1 = Mid(data_line, CInt(idx + 2 + (bara_win - 1)), Len(data_line)) '右側分割文字列
                         End If
                     End If
             End Select
@@ -194,6 +198,7 @@ L0:
         Next
         Exit Sub
 L0:
+        MsgBox("分割処理でエラーが発生しました。" & vbCrLf & Err.Description)
         On Error Resume Next
     End Sub
     ''' <summary>

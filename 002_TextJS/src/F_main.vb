@@ -78,7 +78,7 @@ err_head:
         ' Item i-1 holds the first i characters: for "abc" the items are "a", "ab", "abc". An
         ' empty entry leaves the list empty.
         For i = 1 To Len(strA)
-            t_d = VBStrings.Left(strA, i)
+            t_d = Strings.Left(strA, i)
             ' Replacement changes only the shown text. Splits read cb_data, so the item index
             ' still equals the prefix length minus one.
             If F_set.CB_chikan.Checked Then
@@ -152,10 +152,10 @@ err_head:
         If ex_f Then
             '開始
             '後
-            str1 = VBStrings.Left(t_cb, LB_main.SelectedIndex + 1)
+            str1 = Strings.Left(t_cb, LB_main.SelectedIndex + 1)
             ' Left takes SelectedIndex+1 characters and Mid the rest: for "abcde" with index 1,
             ' str1 is "ab" and str2 is "cde".
-            str2 = VBStrings.Mid(t_cb, LB_main.SelectedIndex + 2, Len(t_cb))
+            str2 = Strings.Mid(t_cb, LB_main.SelectedIndex + 2, Len(t_cb))
 
             '文字種別処理
             If F_set.RB_apo.Checked Then
@@ -218,8 +218,8 @@ err_head:
         ' unchanged.
         t_d2 = StrConv(t_d, VbStrConv.Narrow)
 
-        b1 = Validation.IsNumeric(t_d2)
-        If VBStrings.Left(t_d2, 1) = "0" Then
+        b1 = Information.IsNumeric(t_d2)
+        If Strings.Left(t_d2, 1) = "0" Then
             b2 = True
         Else
             b2 = False

@@ -13,7 +13,7 @@ Public Class F_pagenovb
     Public end_dno As Integer
     '最後の抽出番号　　　
 
-    Private Sub Form1_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
+    Private Sub F_pagenovb_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
         On Error Resume Next
 
         data_get()
@@ -24,7 +24,7 @@ Public Class F_pagenovb
 
         Dim er_f As Boolean
         Dim print_ex As String
-        On Error GoTo Err_Renamed
+        On Error GoTo err_head
         Dim name_d As String = String.Empty
         Dim data_d As String = String.Empty
 
@@ -75,7 +75,7 @@ Public Class F_pagenovb
         End If
 
         Exit Sub
-Err_Renamed:
+err_head:
         On Error Resume Next
 
         Debug.Print("Error! ")
@@ -88,7 +88,7 @@ Err_Renamed:
         ' er_f - true :クリップボードにデータ無し、false:rp作成完了
 
         Dim ti As Integer
-        On Error GoTo Err_Renamed
+        On Error GoTo err_head
 
         Dim bl_td(10000) As String
         If Clipboard.ContainsText Then
@@ -269,7 +269,7 @@ Err_Renamed:
         End If
 
         Exit Sub
-Err_Renamed:
+err_head:
         On Error Resume Next
         Debug.Print("Error! ")
         er_f = True
@@ -314,7 +314,7 @@ Err_Renamed:
     Sub data_get()
 
         Dim t_ti As Integer
-        On Error GoTo Err_Renamed
+        On Error GoTo err_head
 
         Dim it As String
         Dim i As Integer = 10000
@@ -352,7 +352,7 @@ Err_Renamed:
         Exit Sub
         'エラー処理
 
-Err_Renamed:
+err_head:
         On Error Resume Next
 
         Debug.Print("Error! ")
@@ -362,7 +362,7 @@ Err_Renamed:
     Function data_chk(ByVal cmp_d As String)
 
         '全くの同じデータがあったらFalse
-        On Error GoTo Err_Renamed
+        On Error GoTo err_head
 
         Dim it As String
         Dim i As Integer = 10000
@@ -390,7 +390,7 @@ Err_Renamed:
         end_dno = i
         Exit Function
 
-Err_Renamed:
+err_head:
         On Error Resume Next
 
         Debug.Print("Error! ")
@@ -400,7 +400,7 @@ Err_Renamed:
     End Function
 
     Private Sub B_dtdel_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles B_dtdel.Click
-        On Error GoTo Err_Renamed
+        On Error GoTo err_head
         'エラー処理
 
         '選択されてなかった場合
@@ -423,7 +423,7 @@ Err_Renamed:
 
         Exit Sub
 
-Err_Renamed:
+err_head:
         On Error Resume Next
 
         Debug.Print("Error! ")
@@ -432,7 +432,7 @@ Err_Renamed:
 
     Private Sub B_cbout_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles B_cbout.Click
         'クリップボードに転送
-        On Error GoTo Err_Renamed
+        On Error GoTo err_head
         'エラー処理
 
         Dim svd_l As String = String.Empty
@@ -455,7 +455,7 @@ Err_Renamed:
 
         Exit Sub
 
-Err_Renamed:
+err_head:
         On Error Resume Next
 
         Debug.Print("Error! ")

@@ -263,7 +263,7 @@ err_head:
         Dim bb1, bb2 As Boolean
         Dim bb3 As Integer
 
-        MsgBox(dara_chk(t_s5, bb3, bb1, bb2))
+        MsgBox(path_chk(t_s5, bb3, bb1, bb2))
         MsgBox("フォルダがあるか＝" & bb1)
         MsgBox("￥があるか＝" & bb2)
 

@@ -8,21 +8,21 @@ Module M_sub
     ''' ex_n 1 strips a trailing "\", as in "C:\tmp\" to "C:\tmp"; ex_n 2 adds one; other values
     ''' return the path unchanged. chk_y tells whether the input ended in "\".
     ''' </summary>
-    Public Function dara_chk(ByVal path As String, ByVal ex_n As Integer, ByRef chk_f As Boolean, ByRef chk_y As Boolean)
+    Public Function path_chk(ByVal path As String, ByVal ex_n As Integer, ByRef chk_f As Boolean, ByRef chk_y As Boolean)
 
         'パスの終端に［\］がある場合は除去した文字列を返します。
         On Error GoTo L0
         Dim path_work As String
-        dara_chk = path
+        path_chk = path
         If Right(path, 1) = "\" Then
             chk_y = True
             If ex_n = 1 Then
-                dara_chk = Left(path, Len(path) - 1)        '末尾の文字を除去
+                path_chk = Left(path, Len(path) - 1)        '末尾の文字を除去
             End If
         Else
             chk_y = False
             If ex_n = 2 Then
-                dara_chk = path & "\"
+                path_chk = path & "\"
             End If
         End If
         If Right(path, 1) = "\" Then

@@ -84,7 +84,7 @@ err_head:
             If F_set.CB_chikan.Checked Then
                 t_d = t_d.Replace(" ", F_set.TB_han.Text)
                 t_d = t_d.Replace("　", F_set.TB_zen.Text)
-                t_d = t_d.Replace(Chr(9), F_set.TB_tab.Text)
+                t_d = t_d.Replace(vbTab, F_set.TB_tab.Text)
 
                 LB_main.Items.Add(t_d)
             Else
@@ -169,7 +169,7 @@ err_head:
 
 
             ' If none of the three output options is checked, strto stays empty.
-            If F_set.RB_excel.Checked Then strto = str1 & Chr(9) & str2
+            If F_set.RB_excel.Checked Then strto = str1 & vbTab & str2
 
             If F_set.RB_csv.Checked Then strto = str1 & "," & str2
 

@@ -214,11 +214,11 @@ L0:
 
         Select Case mode_n
             Case 1 '単項目分離併合
-                data_line = data_line.Replace(Chr(&H9), "")
+                data_line = data_line.Replace(vbTab, "")
             Case 2 '複数項目分離併合
-                data_line = data_line.Replace(Chr(&H9), "")
-                data_line = data_line.Replace(Chr(&HD), "")
-                data_line = data_line.Replace(Chr(&HA), "")
+                data_line = data_line.Replace(vbTab, "")
+                data_line = data_line.Replace(vbCr, "")
+                data_line = data_line.Replace(vbLf, "")
         End Select
 
 

@@ -209,7 +209,6 @@ err_head:
     End Sub
 
     Public Function num_chk(ByVal t_d As String)
-        Dim o As Object
         Dim b1, b2 As Boolean
         Dim t_d2 As String
 
@@ -227,12 +226,10 @@ err_head:
 
         ' A numeric value with a leading zero gets an apostrophe so spreadsheets keep it as text.
         If b1 And b2 Then
-            o = "'" & t_d
+            num_chk = "'" & t_d
         Else
-            o = t_d
+            num_chk = t_d
         End If
-
-        num_chk = o
 
     End Function
 

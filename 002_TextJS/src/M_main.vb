@@ -82,15 +82,13 @@ L0:
 
         If System.IO.File.Exists(System.Windows.Forms.Application.StartupPath & "\" & My.Application.Info.AssemblyName & "_cb.txt") Then
             r = New System.IO.StreamReader(System.Windows.Forms.Application.StartupPath & "\" & My.Application.Info.AssemblyName & "_cb.txt", System.Text.Encoding.GetEncoding("shift_jis"))
-            Dim line As String = String.Empty
 
 
             While r.Peek() >= 0
 
-                Dim strAll As String = r.ReadLine()
                 ' Grown before it fills, so the entry after the last line always exists.
                 If i >= UBound(cb_data) Then ReDim Preserve cb_data(2 * i)
-                cb_data(i) = strAll
+                cb_data(i) = r.ReadLine()
                 i = i + 1
 
             End While

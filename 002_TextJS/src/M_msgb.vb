@@ -32,10 +32,9 @@ Module M_msgb
         Eb_num_r = 0                     '初期化
         If Exact_mbs = True Then         'msgboxを表示する場合
             Dim msg_f As New F_msgb
-            Dim dlg_res As Object = msg_f.ShowDialog()
             ' Only OK, No and Cancel are mapped; any other result leaves Exact_msg at its previous
             ' value.
-            Select Case dlg_res
+            Select Case msg_f.ShowDialog()
                 Case DialogResult.OK
                     Exact_msg = 1
                 Case DialogResult.No
@@ -72,7 +71,6 @@ L0:
     End Sub
     Public Sub nomal_msgbox()
         On Error GoTo L0
-        Dim c_title As String
         Dim i As Integer
         Dim Array() As String '行分割文字列（配列）
         ' Commas in Emsg_t separate lines, so "A,B" is shown on two lines and a comma cannot be
